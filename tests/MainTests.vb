@@ -46,6 +46,39 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub ListedMailboxIsOk()
+        Check("john@example.com")
+        Assert.Equal("OK", Main.lResult.Text)
+        Assert.Equal("Email address REALLY exists on example.com.", Main.lDesc.Text)
+        Assert.Contains("5. Checking email address existing...OK", Main.tbInteraction.Text)
+        Assert.Contains("<< Answer: 220 ", Main.tbInteraction.Text)
+        Assert.Contains("<< Answer: 250 OK", Main.tbInteraction.Text)
+    End Sub
+
+    <Fact>
+    Public Sub UnlistedMailboxIsBad()
+        Check("nobody@example.com")
+        Assert.Equal("BAD", Main.lResult.Text)
+        Assert.Equal("Email address does NOT exists on example.com.", Main.lDesc.Text)
+        Assert.Contains("<< Answer: 550 ", Main.tbInteraction.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DomainWithoutRecordIsBad()
+        Check("john@norecord.example")
+        Assert.Equal("BAD", Main.lResult.Text)
+        Assert.Equal("Invalid email server or cannot connect to it in your network environment.", Main.lDesc.Text)
+    End Sub
+
+    <Fact>
+    Public Sub RefusedConnectionIsBad()
+        Check("john@example.net")
+        Assert.Equal("BAD", Main.lResult.Text)
+        Assert.Contains("<< ERROR: ", Main.tbInteraction.Text)
+        Assert.True(Main.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub EmptyButtonClearsAddress()
         Main.Show()
         Main.tbEmail.Text = "john@example.com"
