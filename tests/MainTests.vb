@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class MainTests
     ''' <summary>
     ''' Types an address into Main's default instance and clicks Check Now.
@@ -18,6 +20,8 @@ Public Class MainTests
                            End Sub
         t.Start()
         My.Application.Run(New String() {})
+        ' Drains what the ended run left queued, which would otherwise end the next modal dialog.
+        Application.DoEvents()
         Assert.True(opened)
         Assert.Equal(Application.StartupPath, Declarer.startPath)
     End Sub
