@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 Public Class MenuTests
     Private Shared ReadOnly opened As String = Path.Combine(Path.GetTempPath(), "explorer-test.log")
 
