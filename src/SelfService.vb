@@ -61,8 +61,9 @@ Friend Module SelfService
     End Function
 
     ''' <summary>
-    ''' Makes one Read of up to 2048 bytes, so a reply that arrives in several packets comes back
-    ''' only in part. Returns an empty string when nothing is read.
+    ''' Reads up to 2048 bytes at a time until the reply ends with a complete last line, one whose
+    ''' code is not followed by "-", so a reply of several lines or packets comes back whole.
+    ''' Returns an empty string when nothing is read.
     ''' </summary>
     Private Function GetData(ByRef ns As NetworkStream) As String
         ' Errors are resumed past unless the startup path ends in Debug.
@@ -76,10 +77,14 @@ Friend Module SelfService
 
         Dim readed As Integer
 
-        readed = ns.Read(buffer, 0, &H800)
-        If (readed > 0) Then
-            ret = Encoding.ASCII.GetString(buffer, 0, readed)
-        End If
+        Do
+            ' A read that fails leaves 0 here and ends the loop.
+            readed = 0
+            readed = ns.Read(buffer, 0, &H800)
+            If (readed > 0) Then
+                ret = ret & Encoding.ASCII.GetString(buffer, 0, readed)
+            End If
+        Loop While readed > 0 And Not Regex.IsMatch(ret, "(^|\n)\d{3}( [^\n]*)?\r?\n$")
 
         Return ret
 
@@ -173,6 +178,9 @@ Friend Module SelfService
             End If
 
         End While
+        processFind.StandardInput.Close()
+        mystreamFind.Close()
+        processFind.Close()
 
         Return mailServer.Trim
 

@@ -55,7 +55,7 @@ Public Class MainTests
         Assert.Equal("OK", Main.lResult.Text)
         Assert.Equal("Email address REALLY exists on example.com.", Main.lDesc.Text)
         Assert.Contains("5. Checking email address existing...OK", Main.tbInteraction.Text)
-        Assert.Contains("<< Answer: 220 ", Main.tbInteraction.Text)
+        Assert.Contains("<< Answer: 220-localhost stand-in mail server" & vbCrLf & "220 ready", Main.tbInteraction.Text)
         Assert.Contains("<< Answer: 250 OK", Main.tbInteraction.Text)
     End Sub
 
