@@ -75,16 +75,16 @@ Friend Module SelfService
 
         Dim buffer As Byte() = New Byte(2048) {}
 
-        Dim readed As Integer
+        Dim bytesRead As Integer
 
         Do
             ' A read that fails leaves 0 here and ends the loop.
-            readed = 0
-            readed = ns.Read(buffer, 0, &H800)
-            If (readed > 0) Then
-                ret = ret & Encoding.ASCII.GetString(buffer, 0, readed)
+            bytesRead = 0
+            bytesRead = ns.Read(buffer, 0, &H800)
+            If (bytesRead > 0) Then
+                ret = ret & Encoding.ASCII.GetString(buffer, 0, bytesRead)
             End If
-        Loop While readed > 0 And Not Regex.IsMatch(ret, "(^|\n)\d{3}( [^\n]*)?\r?\n$")
+        Loop While bytesRead > 0 And Not Regex.IsMatch(ret, "(^|\n)\d{3}( [^\n]*)?\r?\n$")
 
         Return ret
 
@@ -299,11 +299,11 @@ Friend Module SelfService
 
     Public Sub CheckLatestVer(Optional ByVal silent As Boolean = False)
         Dim latestVer As String = String.Empty
-        Dim wclint As WebClient = New WebClient
+        Dim client As WebClient = New WebClient
         Dim errMsg As String = "Cannot connect to ZALVINIA server to check the new version, please check the Internet connection and try again." + vbCrLf + vbCrLf + "Please note that if you get the Internet connection through a proxy server, you must set the proxy in Microsoft Internet Explorer."
         Try
 
-            latestVer = wclint.DownloadString(My.Settings.u_ver)
+            latestVer = client.DownloadString(My.Settings.u_ver)
             ' Replies of 3 to 9 characters are treated as a version, and any other length is
             ' reported as a connection failure.
             If latestVer.Length > 2 And latestVer.Length < 10 Then
