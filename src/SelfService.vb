@@ -98,15 +98,11 @@ Friend Module SelfService
             On Error Resume Next
         End If
 
-        Dim ret As String = String.Empty
-
-        Dim buffer As Byte() = Encoding.ASCII.GetBytes(data.ToCharArray())
+        Dim buffer As Byte() = Encoding.ASCII.GetBytes(data)
 
         ns.Write(buffer, 0, buffer.Length)
 
-        ret = GetData(ns)
-
-        Return ret
+        Return GetData(ns)
 
     End Function
 
@@ -143,7 +139,7 @@ Friend Module SelfService
         End If
 
         ' Index 1 is the text between the first and second @.
-        Dim domain As String = ea.Split(CChar("@"))(1)
+        Dim domain As String = ea.Split("@"c)(1)
         ' Only word characters, dots and hyphens reach the nslookup argument.
         If Not Regex.IsMatch(If(domain, String.Empty).Trim, "^\w[\w.-]*$") Then Return String.Empty
 
