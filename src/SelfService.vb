@@ -187,6 +187,7 @@ Friend Module SelfService
             On Error Resume Next
         End If
 
+        Const invalidChars As String = "!#$%^&*()=+{}[]|\;:'/?>,< "
         Dim i As Integer
         emailAddress = emailAddress.Trim()
 
@@ -199,17 +200,17 @@ Friend Module SelfService
 
         ' check for any invalid characters
 
-        If Len(emailAddress) > Len("!#$%^&*()=+{}[]|\;:'/?>,< ") Then
+        If Len(emailAddress) > Len(invalidChars) Then
             ' Loops over the shorter of the two strings, since the test is the same either way.
-            For i = 1 To Len("!#$%^&*()=+{}[]|\;:'/?>,< ")
-                If InStr(emailAddress, Mid("!#$%^&*()=+{}[]|\;:'/?>,< ", i, 1)) > 0 Then
+            For i = 1 To Len(invalidChars)
+                If InStr(emailAddress, Mid(invalidChars, i, 1)) > 0 Then
                     CheckEmailFormat = False
                     Exit Function
                 End If
             Next
         Else
             For i = 1 To Len(emailAddress)
-                If InStr("!#$%^&*()=+{}[]|\;:'/?>,< ", Mid(emailAddress, i, 1)) > 0 Then
+                If InStr(invalidChars, Mid(emailAddress, i, 1)) > 0 Then
                     CheckEmailFormat = False
                     Exit Function
                 End If
