@@ -80,7 +80,7 @@ Friend Module SelfService
         Do
             ' A read that fails leaves 0 here and ends the loop.
             bytesRead = 0
-            bytesRead = ns.Read(buffer, 0, &H800)
+            bytesRead = ns.Read(buffer, 0, 2048)
             If (bytesRead > 0) Then
                 ret = ret & Encoding.ASCII.GetString(buffer, 0, bytesRead)
             End If
